@@ -4,11 +4,28 @@ Option Explicit On
 Imports Outlook = Microsoft.Office.Interop.Outlook
 Imports Office = Microsoft.Office.Core
 
+<System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+Partial Public NotInheritable Class OutlookInterface
+    Inherits Microsoft.Office.Tools.Outlook.OutlookAddInBase
+
+    Friend Application As Outlook.Application
+
+    Public Sub New(factory As Microsoft.Office.Tools.Outlook.Factory, application As Outlook.Application)
+        Globals.Factory = factory
+        Globals.OutlookInterface = Me
+        Me.Application = application
+    End Sub
+
+End Class
 
 <System.Diagnostics.DebuggerNonUserCodeAttribute(), System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Tools.Office.ProgrammingModel.dll", "15.0.0.0")> _
 Partial Friend NotInheritable Class Globals
 
+    Private Shared _OutlookInterface As OutlookInterface
+
     Private Shared _factory As Microsoft.Office.Tools.Outlook.Factory
+
+    Private Shared _ThisRibbonCollection As ThisRibbonCollection
 
     Private Shared _ThisFormRegionCollection As ThisFormRegionCollection
 
@@ -58,6 +75,16 @@ Partial Friend NotInheritable Class Globals
             Return _ThisFormRegionCollection
         End Get
     End Property
+
+End Class
+
+<System.Diagnostics.DebuggerNonUserCodeAttribute()> _
+Friend NotInheritable Class ThisRibbonCollection
+    Inherits Microsoft.Office.Tools.Ribbon.RibbonCollectionBase
+
+    Friend Sub New(factory As Microsoft.Office.Tools.Ribbon.RibbonFactory)
+        MyBase.New(factory)
+    End Sub
 
 End Class
 

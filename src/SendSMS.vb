@@ -13,8 +13,8 @@ Public Class SendSMS
 
 
     Private Sub bSend_Click(sender As Object, e As EventArgs) Handles bSend.Click
-        ' Expects recipient text as "name @ number". InStr is 1-based, so "Ann @ 555" gives 5: the
-        ' number starts at 8 and the name trims to "Ann".
+        ' Expects recipient text as "name @ number". InStr is 1-based, so "Ann @ 555" gives 4: the
+        ' number starts at 7 and the name trims to "Ann".
         Dim indexPos As Integer = InStr(cbRecipient.Text, " @ ")
         lSending.Visible = True
         Dim res As Integer = Utility.SendTheSMS(tbMessage.Text, "[SMS:" & Mid(cbRecipient.Text, indexPos + 3) & "]", cbSendAsFlash.Checked)

@@ -7,19 +7,19 @@ Public Class SendSMS
 
             cbRecipient.Items.Add(OutlookInterface.ContactArray(l))
         Next
-        ' Throws if no contact was added, since index 0 must exist.
-        cbRecipient.SelectedIndex = 0
+        ' Selects the first contact, when there is one.
+        If cbRecipient.Items.Count > 0 Then cbRecipient.SelectedIndex = 0
     End Sub
 
 
     Private Sub bSend_Click(sender As Object, e As EventArgs) Handles bSend.Click
         ' Expects recipient text as "name @ number". InStr is 1-based, so "Ann @ 555" gives 4: the
-        ' number starts at 7 and the name trims to "Ann".
+        ' number starts at 7 and the name trims to "Ann"; a plain number is both number and name.
         Dim indexPos As Integer = InStr(cbRecipient.Text, " @ ")
         lSending.Visible = True
-        Dim res As Integer = Utility.SendTheSMS(tbMessage.Text, "[SMS:" & Mid(cbRecipient.Text, indexPos + 3) & "]", cbSendAsFlash.Checked)
+        Dim res As Integer = Utility.SendTheSMS(tbMessage.Text, "[SMS:" & If(indexPos = 0, cbRecipient.Text, Mid(cbRecipient.Text, indexPos + 3)) & "]", cbSendAsFlash.Checked)
         lSending.Visible = False
-        Dim sto As String = Trim(Mid(cbRecipient.Text, 1, indexPos))
+        Dim sto As String = If(indexPos = 0, cbRecipient.Text, Trim(Mid(cbRecipient.Text, 1, indexPos)))
         ' Zero means success; Sent Items gets the message either way.
         If res = 0 Then
             Utility.SaveToSent(sto, "Message sent to " & cbRecipient.Text, tbMessage.Text)

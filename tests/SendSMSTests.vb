@@ -53,6 +53,15 @@ Public Class SendSMSTests
         Assert.Equal({"Ann Archer @ +15550100", "Carol Clark @ 555-CALL"}, recipients.Items.Cast(Of String))
         Assert.Equal("Ann Archer @ +15550100", recipients.Text)
         form.Close()
+        Dim contacts As Items = outlook.Session.GetDefaultFolder(OlDefaultFolders.olFolderContacts).Items, saved = contacts.ToArray()
+        contacts.Clear()
+        Try
+            form = OpenSendSMS()
+            Assert.Empty(CType(form.Controls("cbRecipient"), Windows.Forms.ComboBox).Items)
+            form.Close()
+        Finally
+            For Each contact In saved : contacts.Add(contact) : Next
+        End Try
     End Sub
 
     <Fact>
@@ -76,6 +85,8 @@ Public Class SendSMSTests
         Assert.Equal({"Ann Archer", "Message sent to Ann Archer @ +15550100", "See you at 8"}, {LastSent().To, LastSent().Subject, LastSent().Body})
         Dim logPath As String = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.ApplicationData), "SMSItOutlookInterface", "SMS.log")
         Assert.EndsWith(" Message sent to Ann Archer @ +15550100" & vbCrLf, IO.File.ReadAllText(logPath))
+        Assert.Equal("SMS to 5550123: Hi" & Environment.NewLine, Send("5550123", "Hi", False))
+        Assert.Equal("5550123", LastSent().To)
     End Sub
 
     <Fact>
